@@ -1,0 +1,82 @@
+' The Access tab, through the stand-in in stubs/OleDb.vb, on a SQLite file that the test makes.
+Public Class AccessTests
+    Implements IDisposable
+
+    Private ReadOnly File As String = IO.Path.Combine(IO.Path.GetTempPath(), "testmysql-access.db")
+    Private ReadOnly Database As String = "DRIVER={SQLite3};Database=" & File & ";"
+    Private ReadOnly Form As New TestMySql.MySQLConnection
+
+    Public Sub New()
+        IO.File.Delete(File)
+        Execute(Database, "CREATE TABLE goods (id INTEGER, title TEXT, made DATE)",
+                "INSERT INTO goods VALUES (1, 'Chair', '2020-01-02'), (2, 'Table', NULL)")
+        Form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.btnCloseConnect.PerformClick()
+        Form.Dispose()
+    End Sub
+
+    Private Sub Connect(ByVal path As String)
+        Form.TabControl2.SelectedTab = Form.TabPage5
+        Form.txtboxPathToAccess.Text = path
+        Form.btnConnectToAccess.PerformClick()
+    End Sub
+
+    Private Sub SelectGoods()
+        Connect(File)
+        Form.TabControl1.SelectedTab = Form.tabValuesInTables
+        Form.lstvTables.Items("goods").Selected = True
+    End Sub
+
+    <Fact>
+    Public Sub ConnectShowsTablesColumnsAndTypes()
+        Connect(File)
+        Assert.Contains("Соединение прошло удачно.", Form.txtboxConnectionString.Text)
+        Assert.Contains("Процедура заполнения полей прошла удачно", Form.txtboxConnectionString.Text)
+        Dim goods As TreeNode = Form.trvStructure.Nodes("goods")
+        Assert.Equal({"id", "title", "made"}, goods.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({"int", "txt", "date"}, goods.Nodes.Cast(Of TreeNode).Select(Function(n) n.Nodes(0).Text))
+        Assert.True(Form.lstvTables.Items.ContainsKey("goods"))
+    End Sub
+
+    <Fact>
+    Public Sub ConnectToAMissingFileLogsTheErrorAndMakesNoFile()
+        Dim missing As String = IO.Path.Combine(IO.Path.GetTempPath(), "testmysql-missing.db")
+        Connect(missing)
+        Assert.Contains("Соединение не осущесвилось!", Form.txtboxConnectionString.Text)
+        Assert.Contains("OdbcException", Form.txtboxConnectionString.Text)
+        Assert.False(IO.File.Exists(missing))
+    End Sub
+
+    <Fact>
+    Public Sub SelectingATableFillsTheGrid()
+        SelectGoods()
+        Assert.Equal("made", Form.dgvValues.Columns(2).Name)
+        Assert.Equal("Table", Form.dgvValues.Rows(1).Cells("title").Value)
+        Assert.Equal(New Date(2020, 1, 2), Form.dgvValues.Rows(0).Cells("made").Value)
+    End Sub
+
+    <Fact>
+    Public Sub EditingACellUpdatesTheRowItStandsIn()
+        SelectGoods()
+        EditCell(Form, 1, "title", "Desk")
+        Assert.Equal("Desk", Scalar(Database, "SELECT title FROM goods WHERE id = 2"))
+        Assert.Equal("Chair", Scalar(Database, "SELECT title FROM goods WHERE id = 1"))
+    End Sub
+
+    <Fact>
+    Public Sub EditingAnAddedRowInsertsIt()
+        SelectGoods()
+        EditCell(Form, Form.dgvValues.Rows.Add(), "title", "Lamp")
+        Assert.Equal(1, CInt(Scalar(Database, "SELECT COUNT(*) FROM goods WHERE title = 'Lamp'")))
+    End Sub
+
+    <Fact>
+    Public Sub CloseEndsTheSession()
+        Connect(File)
+        Form.btnCloseConnect.PerformClick()
+        Assert.Contains("Закрытие прошло удачно." & vbNewLine, Form.txtboxConnectionString.Text)
+    End Sub
+End Class
