@@ -1,21 +1,14 @@
 ' The Access tab, through the stand-in in stubs/OleDb.vb, on a SQLite file that the test makes.
 Public Class AccessTests
-    Implements IDisposable
+    Inherits FormTests
 
     Private ReadOnly File As String = IO.Path.Combine(IO.Path.GetTempPath(), "testmysql-access.db")
     Private ReadOnly Database As String = "DRIVER={SQLite3};Database=" & File & ";"
-    Private ReadOnly Form As New TestMySql.MySQLConnection
 
     Public Sub New()
         IO.File.Delete(File)
         Execute(Database, "CREATE TABLE goods (id INTEGER, title TEXT, made DATE)",
                 "INSERT INTO goods VALUES (1, 'Chair', '2020-01-02'), (2, 'Table', NULL)")
-        Form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.btnCloseConnect.PerformClick()
-        Form.Dispose()
     End Sub
 
     Private Sub Connect(ByVal path As String)
@@ -26,8 +19,7 @@ Public Class AccessTests
 
     Private Sub SelectGoods()
         Connect(File)
-        Form.TabControl1.SelectedTab = Form.tabValuesInTables
-        Form.lstvTables.Items("goods").Selected = True
+        SelectTable("goods")
     End Sub
 
     <Fact>
@@ -61,7 +53,7 @@ Public Class AccessTests
     <Fact>
     Public Sub EditingACellUpdatesTheRowItStandsIn()
         SelectGoods()
-        EditCell(Form, 1, "title", "Desk")
+        EditCell(1, "title", "Desk")
         Assert.Equal("Desk", Scalar(Database, "SELECT title FROM goods WHERE id = 2"))
         Assert.Equal("Chair", Scalar(Database, "SELECT title FROM goods WHERE id = 1"))
     End Sub
@@ -69,7 +61,7 @@ Public Class AccessTests
     <Fact>
     Public Sub EditingAnAddedRowInsertsIt()
         SelectGoods()
-        EditCell(Form, Form.dgvValues.Rows.Add(), "title", "Lamp")
+        EditCell(Form.dgvValues.Rows.Add(), "title", "Lamp")
         Assert.Equal(1, CInt(Scalar(Database, "SELECT COUNT(*) FROM goods WHERE title = 'Lamp'")))
     End Sub
 

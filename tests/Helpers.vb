@@ -1,4 +1,4 @@
-' What the tests of both tabs share: their own SQL beside the program's, and a cell edited as a user edits it.
+' What the tests of both tabs share: their own SQL beside the program's, and the window driven as a user drives it.
 Module Helpers
 
     Sub Execute(ByVal connectionString As String, ByVal ParamArray sql As String())
@@ -17,10 +17,33 @@ Module Helpers
         End Using
     End Function
 
-    Sub EditCell(ByVal form As TestMySql.MySQLConnection, ByVal row As Integer, ByVal column As String, ByVal value As String)
-        form.dgvValues.CurrentCell = form.dgvValues.Rows(row).Cells(column)
-        form.dgvValues.BeginEdit(False)
-        form.dgvValues.EditingControl.Text = value
-        form.dgvValues.EndEdit()
-    End Sub
 End Module
+
+' The program's window, shown for a test and closed after it.
+Public MustInherit Class FormTests
+    Implements IDisposable
+
+    Protected ReadOnly Form As New TestMySql.MySQLConnection
+
+    Protected Sub New()
+        Form.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Form.btnCloseConnect.PerformClick()
+        Form.Dispose()
+    End Sub
+
+    ' The list raises no SelectedIndexChanged while its tab is hidden.
+    Protected Sub SelectTable(ByVal table As String)
+        Form.TabControl1.SelectedTab = Form.tabValuesInTables
+        Form.lstvTables.Items(table).Selected = True
+    End Sub
+
+    Protected Sub EditCell(ByVal row As Integer, ByVal column As String, ByVal value As String)
+        Form.dgvValues.CurrentCell = Form.dgvValues.Rows(row).Cells(column)
+        Form.dgvValues.BeginEdit(False)
+        Form.dgvValues.EditingControl.Text = value
+        Form.dgvValues.EndEdit()
+    End Sub
+End Class

@@ -2,21 +2,14 @@
 
 ' The MySQL tab against the MariaDB database and user that tests/run.sh creates.
 Public Class MySqlTests
-    Implements IDisposable
+    Inherits FormTests
 
     Private Const Driver As String = "DRIVER={MariaDB Unicode};SERVER=localhost;DATABASE=testmysql;UID=tester;PASSWORD=tester;OPTION=3;CHARSET=cp1251;"
-    Private ReadOnly Form As New TestMySql.MySQLConnection
 
     Public Sub New()
         Execute(Driver, "DROP TABLE IF EXISTS people",
                 "CREATE TABLE people (id INT AUTO_INCREMENT PRIMARY KEY, name VARCHAR(50), city VARCHAR(50))",
                 "INSERT INTO people (name, city) VALUES ('Ivan', 'Moscow'), ('Olga', 'Kazan')")
-        Form.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Form.btnCloseConnect.PerformClick()
-        Form.Dispose()
     End Sub
 
     Private Sub Connect(ByVal password As String)
@@ -30,8 +23,7 @@ Public Class MySqlTests
 
     Private Sub SelectPeople()
         Connect("tester")
-        Form.TabControl1.SelectedTab = Form.tabValuesInTables
-        Form.lstvTables.Items("people").Selected = True
+        SelectTable("people")
     End Sub
 
     <Fact>
@@ -65,7 +57,7 @@ Public Class MySqlTests
     <Fact>
     Public Sub EditingACellUpdatesTheRowItStandsIn()
         SelectPeople()
-        EditCell(Form, 1, "city", "Тверь")
+        EditCell(1, "city", "Тверь")
         Assert.Contains("WHERE id=2 AND name='Olga'", Form.txtboxConnectionString.Text)
         Assert.Equal("Тверь", Scalar(Driver, "SELECT city FROM people WHERE id = 2"))
         Assert.Equal("Moscow", Scalar(Driver, "SELECT city FROM people WHERE id = 1"))
@@ -75,7 +67,7 @@ Public Class MySqlTests
     Public Sub EditingAnAddedRowInsertsIt()
         SelectPeople()
         Dim row As Integer = Form.dgvValues.Rows.Add()
-        EditCell(Form, row, "name", "Анна")
+        EditCell(row, "name", "Анна")
         Assert.Equal(1, CInt(Scalar(Driver, "SELECT COUNT(*) FROM people WHERE name = 'Анна'")))
     End Sub
 
