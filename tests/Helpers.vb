@@ -1,4 +1,4 @@
-' What the tests of both tabs share: their own SQL beside the program's, and the window driven as a user drives it.
+' What the tests of both tabs share: their own SQL beside the program's.
 Module Helpers
 
     Sub Execute(ByVal connectionString As String, ByVal ParamArray sql As String())
@@ -16,7 +16,6 @@ Module Helpers
             Return New OdbcCommand(sql, connection).ExecuteScalar()
         End Using
     End Function
-
 End Module
 
 ' The program's window, shown for a test and closed after it.
