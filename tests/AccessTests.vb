@@ -27,10 +27,7 @@ Public Class AccessTests
         Connect(File)
         Assert.Contains("Соединение прошло удачно.", Form.txtboxConnectionString.Text)
         Assert.Contains("Процедура заполнения полей прошла удачно", Form.txtboxConnectionString.Text)
-        Dim goods As TreeNode = Form.trvStructure.Nodes("goods")
-        Assert.Equal({"id", "title", "made"}, goods.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Assert.Equal({"int", "txt", "date"}, goods.Nodes.Cast(Of TreeNode).Select(Function(n) n.Nodes(0).Text))
-        Assert.True(Form.lstvTables.Items.ContainsKey("goods"))
+        AssertTableShown("goods", {"id", "title", "made"}, {"int", "txt", "date"})
     End Sub
 
     <Fact>

@@ -33,6 +33,14 @@ Public MustInherit Class FormTests
         Form.Dispose()
     End Sub
 
+    ' The tree holds the table with its columns, each with its type, and the list holds the table.
+    Protected Sub AssertTableShown(ByVal table As String, ByVal columns As String(), ByVal types As String())
+        Dim node As TreeNode = Form.trvStructure.Nodes(table)
+        Assert.Equal(columns, node.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal(types, node.Nodes.Cast(Of TreeNode).Select(Function(n) n.Nodes(0).Text))
+        Assert.True(Form.lstvTables.Items.ContainsKey(table))
+    End Sub
+
     ' The list raises no SelectedIndexChanged while its tab is hidden.
     Protected Sub SelectTable(ByVal table As String)
         Form.TabControl1.SelectedTab = Form.tabValuesInTables

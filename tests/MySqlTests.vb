@@ -32,10 +32,7 @@ Public Class MySqlTests
         Dim log As String = Form.txtboxConnectionString.Text
         Assert.Contains("DRIVER={MariaDB Unicode};SERVER=localhost;DATABASE=testmysql;UID=tester;", log)
         Assert.Contains("Соединение прошло удачно.", log)
-        Dim people As TreeNode = Form.trvStructure.Nodes("people")
-        Assert.Equal({"id", "name", "city"}, people.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Assert.Equal({"int(11)", "varchar(50)", "varchar(50)"}, people.Nodes.Cast(Of TreeNode).Select(Function(n) n.Nodes(0).Text))
-        Assert.True(Form.lstvTables.Items.ContainsKey("people"))
+        AssertTableShown("people", {"id", "name", "city"}, {"int(11)", "varchar(50)", "varchar(50)"})
     End Sub
 
     <Fact>
@@ -66,8 +63,7 @@ Public Class MySqlTests
     <Fact>
     Public Sub EditingAnAddedRowInsertsIt()
         SelectPeople()
-        Dim row As Integer = Form.dgvValues.Rows.Add()
-        EditCell(row, "name", "Анна")
+        EditCell(Form.dgvValues.Rows.Add(), "name", "Анна")
         Assert.Equal(1, CInt(Scalar(Driver, "SELECT COUNT(*) FROM people WHERE name = 'Анна'")))
     End Sub
 
