@@ -68,6 +68,12 @@ Module AConnectionsModule
         End Select
     End Function
 
+    ' A table or column name as SQL takes it even with a space or a reserved word: `name` for MySQL, [name] for Access.
+    Function QuoteName(ByVal Name As String) As String
+        If ConnectionType = 1 Then Return "`" + Name.Replace("`", "``") + "`"
+        Return "[" + Name + "]"
+    End Function
+
     Public Sub AddToLog(ByVal LogTextBox As TextBox, ByVal StringAddToLog As String)
         LogTextBox.Text = "-----------------------------------------------------------------------------------------------------------------------------------------------------------------------------------------" & vbNewLine & _
                            StringAddToLog & vbNewLine & _
@@ -174,7 +180,7 @@ Module AConnectionsModule
 
                     For i = 0 To TreeViewList.Nodes.Count - 1
                         MySQLCommand.CommandType = CommandType.Text
-                        MySQLCommand.CommandText = "DESCRIBE " + TreeViewList.Nodes(i).Text
+                        MySQLCommand.CommandText = "DESCRIBE " + QuoteName(TreeViewList.Nodes(i).Text)
                         StatusConnection += "DESCRIBE " + TreeViewList.Nodes(i).Text + ", "
                         res = MySQLCommand.ExecuteReader
                         While res.Read
@@ -231,7 +237,7 @@ Module AConnectionsModule
                 Case 1
                     '-------------------------------------------------------------MySQL--------------------MySQL-----------MySQL----------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "DESCRIBE " + TableName
+                    MySQLCommand.CommandText = "DESCRIBE " + QuoteName(TableName)
                     Dim res As OdbcDataReader = MySQLCommand.ExecuteReader
                     dgvValues.ColumnCount = 0
 
@@ -240,12 +246,12 @@ Module AConnectionsModule
                         dgvValues.ColumnCount += 1
                         If dgvValues.ColumnCount > 1 Then DSSQL += ", "
                         dgvValues.Columns(dgvValues.ColumnCount - 1).Name = res.GetString(0)
-                        DSSQL += dgvValues.Columns(dgvValues.ColumnCount - 1).Name
+                        DSSQL += QuoteName(dgvValues.Columns(dgvValues.ColumnCount - 1).Name)
                     End While
 
                     res.Close()
 
-                    DSSQL += " FROM " + TableName
+                    DSSQL += " FROM " + QuoteName(TableName)
                     MySQLCommand.CommandType = CommandType.Text
                     MySQLCommand.CommandText = DSSQL
 
@@ -275,10 +281,10 @@ Module AConnectionsModule
                         dgvValues.ColumnCount += 1
                         If dgvValues.ColumnCount > 1 Then DSSQL += ", "
                         dgvValues.Columns(dgvValues.ColumnCount - 1).Name = AccessCommandsSchema.Rows.Item(i).Item("COLUMN_NAME").ToString()
-                        DSSQL += dgvValues.Columns(dgvValues.ColumnCount - 1).Name
+                        DSSQL += QuoteName(dgvValues.Columns(dgvValues.ColumnCount - 1).Name)
                     Next
 
-                    DSSQL += " FROM " + TableName
+                    DSSQL += " FROM " + QuoteName(TableName)
 
                     AccessCommand.CommandType = CommandType.Text
                     AccessCommand.CommandText = DSSQL
@@ -322,7 +328,7 @@ Module AConnectionsModule
                 Case 1
                     '-------------------------------------------------------------MySQL-------------MySQL----------MySQL------------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "INSERT INTO " + TableName + " (" + CountName + ") VALUES (" + ValueToTable.ToString + ")"
+                    MySQLCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(CountName) + ") VALUES (" + ValueToTable.ToString + ")"
 
                     DSSQL = MySQLCommand.CommandText
                     MySQLCommand.ExecuteNonQuery()
@@ -331,7 +337,7 @@ Module AConnectionsModule
                 Case 2
                     '--------------------------------------------------------------Access-----------Access---------Access-----------------------------------------------------
                     AccessCommand.CommandType = CommandType.Text
-                    AccessCommand.CommandText = "INSERT INTO " + TableName + " (" + CountName + ") VALUES (" + ValueToTable.ToString + ")"
+                    AccessCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(CountName) + ") VALUES (" + ValueToTable.ToString + ")"
 
                     DSSQL = AccessCommand.CommandText
                     AccessCommand.ExecuteNonQuery()
@@ -358,7 +364,7 @@ Module AConnectionsModule
                 Case 1
                     '-----------------------------------------------------------MySQL---------MySQL-------MySQL------------------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "UPDATE " + TableName + " SET " + CountName + "=" + ValueToTable + " WHERE " + idString
+                    MySQLCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(CountName) + "=" + ValueToTable + " WHERE " + idString
 
                     DSSQL = MySQLCommand.CommandText
                     MySQLCommand.ExecuteNonQuery()
@@ -366,7 +372,7 @@ Module AConnectionsModule
                 Case 2
                     '-------------------------------------------------------------Access----------Access-------Access----------------------------------------------------
                     AccessCommand.CommandType = CommandType.Text
-                    AccessCommand.CommandText = "UPDATE " + TableName + " SET " + CountName + "=" + ValueToTable + " WHERE " + idString
+                    AccessCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(CountName) + "=" + ValueToTable + " WHERE " + idString
 
                     DSSQL = AccessCommand.CommandText
                     AccessCommand.ExecuteNonQuery()

@@ -115,9 +115,9 @@ Public Class MySQLConnection
                             End If
 
                             If Not ReturnTypeOfTrv(Me.lstvTables.Tag, Me.dgvValues.Columns(iii).Name, Me.trvStructure) Then
-                                strWhere += Me.dgvValues.Columns(iii).Name + "=" + Me.dgvValues.Rows(Me.dgvValues.CurrentCellAddress.Y).Cells(iii).Value.ToString
+                                strWhere += AConnectionsModule.QuoteName(Me.dgvValues.Columns(iii).Name) + "=" + Me.dgvValues.Rows(Me.dgvValues.CurrentCellAddress.Y).Cells(iii).Value.ToString
                             Else
-                                strWhere += Me.dgvValues.Columns(iii).Name + "='" + Me.dgvValues.Rows(Me.dgvValues.CurrentCellAddress.Y).Cells(iii).Value.ToString.Replace("'", "''") + "'"
+                                strWhere += AConnectionsModule.QuoteName(Me.dgvValues.Columns(iii).Name) + "='" + Me.dgvValues.Rows(Me.dgvValues.CurrentCellAddress.Y).Cells(iii).Value.ToString.Replace("'", "''") + "'"
                             End If
 
                         End If

@@ -1,4 +1,5 @@
-' The Access tab, through the stand-in in stubs/OleDb.vb, on a SQLite file that the test makes.
+' The Access tab, through the stand-in in stubs/OleDb.vb, on a SQLite file that the test makes,
+' with a table and a column whose names SQL takes only in brackets.
 Public Class AccessTests
     Inherits FormTests
 
@@ -7,8 +8,8 @@ Public Class AccessTests
 
     Public Sub New()
         IO.File.Delete(File)
-        Execute(Database, "CREATE TABLE goods (id INTEGER, title TEXT, made DATE)",
-                "INSERT INTO goods VALUES (1, 'Chair', '2020-01-02'), (2, 'Table', NULL)")
+        Execute(Database, "CREATE TABLE [office goods] ([order] INTEGER, title TEXT, made DATE)",
+                "INSERT INTO [office goods] VALUES (1, 'Chair', '2020-01-02'), (2, 'Table', NULL)")
     End Sub
 
     Private Sub Connect(ByVal path As String)
@@ -19,7 +20,7 @@ Public Class AccessTests
 
     Private Sub SelectGoods()
         Connect(File)
-        SelectTable("goods")
+        SelectTable("office goods")
     End Sub
 
     <Fact>
@@ -27,7 +28,7 @@ Public Class AccessTests
         Connect(File)
         Assert.Contains("Соединение прошло удачно.", Form.txtboxConnectionString.Text)
         Assert.Contains("Процедура заполнения полей прошла удачно", Form.txtboxConnectionString.Text)
-        AssertTableShown("goods", {"id", "title", "made"}, {"int", "txt", "date"})
+        AssertTableShown("office goods", {"order", "title", "made"}, {"int", "txt", "date"})
     End Sub
 
     <Fact>
@@ -51,15 +52,15 @@ Public Class AccessTests
     Public Sub EditingACellUpdatesTheRowItStandsIn()
         SelectGoods()
         EditCell(1, "title", "Desk")
-        Assert.Equal("Desk", Scalar(Database, "SELECT title FROM goods WHERE id = 2"))
-        Assert.Equal("Chair", Scalar(Database, "SELECT title FROM goods WHERE id = 1"))
+        Assert.Equal("Desk", Scalar(Database, "SELECT title FROM [office goods] WHERE [order] = 2"))
+        Assert.Equal("Chair", Scalar(Database, "SELECT title FROM [office goods] WHERE [order] = 1"))
     End Sub
 
     <Fact>
     Public Sub EditingAnAddedRowInsertsIt()
         SelectGoods()
         EditCell(Form.dgvValues.Rows.Add(), "title", "Lamp")
-        Assert.Equal(1, CInt(Scalar(Database, "SELECT COUNT(*) FROM goods WHERE title = 'Lamp'")))
+        Assert.Equal(1, CInt(Scalar(Database, "SELECT COUNT(*) FROM [office goods] WHERE title = 'Lamp'")))
     End Sub
 
     <Fact>

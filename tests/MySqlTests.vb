@@ -55,7 +55,7 @@ Public Class MySqlTests
     Public Sub EditingACellUpdatesTheRowItStandsIn()
         SelectPeople()
         EditCell(1, "city", "Тверь")
-        Assert.Contains("WHERE id=2 AND name='Olga'", Form.txtboxConnectionString.Text)
+        Assert.Contains("WHERE `id`=2 AND `name`='Olga'", Form.txtboxConnectionString.Text)
         Assert.Equal("Тверь", Scalar(Driver, "SELECT city FROM people WHERE id = 2"))
         Assert.Equal("Moscow", Scalar(Driver, "SELECT city FROM people WHERE id = 1"))
     End Sub
