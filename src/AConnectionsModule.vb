@@ -320,7 +320,7 @@ Module AConnectionsModule
 
     End Function
 
-    Public Function AddNewValuesToTable(ByRef StatusConnection As String, ByVal ValueToTable As String, ByVal CountName As String, ByVal TableName As String) As Boolean
+    Public Function AddNewValuesToTable(ByRef StatusConnection As String, ByVal ValueToTable As String, ByVal ColumnName As String, ByVal TableName As String) As Boolean
         Dim DSSQL As String = ""
         Try
 
@@ -328,7 +328,7 @@ Module AConnectionsModule
                 Case 1
                     '-------------------------------------------------------------MySQL-------------MySQL----------MySQL------------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(CountName) + ") VALUES (" + ValueToTable.ToString + ")"
+                    MySQLCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable.ToString + ")"
 
                     DSSQL = MySQLCommand.CommandText
                     MySQLCommand.ExecuteNonQuery()
@@ -337,7 +337,7 @@ Module AConnectionsModule
                 Case 2
                     '--------------------------------------------------------------Access-----------Access---------Access-----------------------------------------------------
                     AccessCommand.CommandType = CommandType.Text
-                    AccessCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(CountName) + ") VALUES (" + ValueToTable.ToString + ")"
+                    AccessCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable.ToString + ")"
 
                     DSSQL = AccessCommand.CommandText
                     AccessCommand.ExecuteNonQuery()
@@ -357,14 +357,14 @@ Module AConnectionsModule
         End Try
     End Function
 
-    Public Function UpdateValuesToTable(ByRef StatusConnection As String, ByVal ValueToTable As String, ByVal CountName As String, ByVal TableName As String, ByVal idString As String) As Boolean
+    Public Function UpdateValuesToTable(ByRef StatusConnection As String, ByVal ValueToTable As String, ByVal ColumnName As String, ByVal TableName As String, ByVal idString As String) As Boolean
         Dim DSSQL As String = ""
         Try
             Select Case ConnectionType
                 Case 1
                     '-----------------------------------------------------------MySQL---------MySQL-------MySQL------------------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(CountName) + "=" + ValueToTable + " WHERE " + idString
+                    MySQLCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(ColumnName) + "=" + ValueToTable + " WHERE " + idString
 
                     DSSQL = MySQLCommand.CommandText
                     MySQLCommand.ExecuteNonQuery()
@@ -372,7 +372,7 @@ Module AConnectionsModule
                 Case 2
                     '-------------------------------------------------------------Access----------Access-------Access----------------------------------------------------
                     AccessCommand.CommandType = CommandType.Text
-                    AccessCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(CountName) + "=" + ValueToTable + " WHERE " + idString
+                    AccessCommand.CommandText = "UPDATE " + QuoteName(TableName) + " SET " + QuoteName(ColumnName) + "=" + ValueToTable + " WHERE " + idString
 
                     DSSQL = AccessCommand.CommandText
                     AccessCommand.ExecuteNonQuery()
