@@ -194,22 +194,22 @@ Module AConnectionsModule
                     '----------------------------------------------------------MySQL------------END------MySQL-----------------------------MySQL---------------------------
                     '--------------------------------------------------------------Access---------Access------------Access-----------------------------------------------
                 Case 2
-                    Dim AccesTablesSchema As DataTable = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "Table"})
+                    Dim AccessTablesSchema As DataTable = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Tables, New Object() {Nothing, Nothing, Nothing, "Table"})
                     Dim AccessFieldsSchema As DataTable
 
-                    For cTables = 0 To AccesTablesSchema.Rows.Count - 1
-                        TreeViewList.Nodes.Add(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), 0, 0)
+                    For cTables = 0 To AccessTablesSchema.Rows.Count - 1
+                        TreeViewList.Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), 0, 0)
 
-                        TreeViewList.Nodes(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Tag = "Table"
-                        DataListView.Items.Add(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), 0)
+                        TreeViewList.Nodes(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Tag = "Table"
+                        DataListView.Items.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), 0)
                         'Columns
 
-                        AccessFieldsSchema = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), Nothing})
+                        AccessFieldsSchema = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString(), Nothing})
 
                         For cFields = 0 To AccessFieldsSchema.Rows.Count - 1
 
-                            TreeViewList.Nodes.Item(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Add(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), 1, 1)
-                            TreeViewList.Nodes.Item(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Item(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString()).Nodes.Add(AccesTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString() + ", data type", TypeAccessToString(Int(AccessFieldsSchema.Rows.Item(cFields).Item("DATA_TYPE").ToString())), 1, 1)
+                            TreeViewList.Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), 1, 1)
+                            TreeViewList.Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString()).Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString() + ", data type", TypeAccessToString(Int(AccessFieldsSchema.Rows.Item(cFields).Item("DATA_TYPE").ToString())), 1, 1)
                         Next
 
                     Next
@@ -274,13 +274,13 @@ Module AConnectionsModule
                     '-------------------------------------------------------------Access-------Access---------------Access---------------------------------------------
                     dgvValues.ColumnCount = 0
                     DSSQL = "SELECT "
-                    Dim AccessCommandsSchema As DataTable
-                    AccessCommandsSchema = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, TableName, Nothing})
+                    Dim AccessFieldsSchema As DataTable
+                    AccessFieldsSchema = AccessConnection.GetOleDbSchemaTable(OleDbSchemaGuid.Columns, New Object() {Nothing, Nothing, TableName, Nothing})
                     dgvValues.ColumnCount = 0
-                    For i = 0 To AccessCommandsSchema.Rows.Count - 1
+                    For i = 0 To AccessFieldsSchema.Rows.Count - 1
                         dgvValues.ColumnCount += 1
                         If dgvValues.ColumnCount > 1 Then DSSQL += ", "
-                        dgvValues.Columns(dgvValues.ColumnCount - 1).Name = AccessCommandsSchema.Rows.Item(i).Item("COLUMN_NAME").ToString()
+                        dgvValues.Columns(dgvValues.ColumnCount - 1).Name = AccessFieldsSchema.Rows.Item(i).Item("COLUMN_NAME").ToString()
                         DSSQL += QuoteName(dgvValues.Columns(dgvValues.ColumnCount - 1).Name)
                     Next
 
@@ -288,18 +288,18 @@ Module AConnectionsModule
 
                     AccessCommand.CommandType = CommandType.Text
                     AccessCommand.CommandText = DSSQL
-                    Dim DAPTablesAccess As OleDbDataReader = AccessCommand.ExecuteReader()
+                    Dim res As OleDbDataReader = AccessCommand.ExecuteReader()
 
                     dgvValues.RowCount = 1
                     Dim RowCount As Integer = -1
-                    While DAPTablesAccess.Read
+                    While res.Read
                         dgvValues.Rows.Add()
                         RowCount += 1
-                        For i = 0 To DAPTablesAccess.FieldCount - 1
-                            If Not DAPTablesAccess.IsDBNull(i) Then dgvValues.Rows(RowCount).Cells(i).Value = DAPTablesAccess.GetValue(i)
+                        For i = 0 To res.FieldCount - 1
+                            If Not res.IsDBNull(i) Then dgvValues.Rows(RowCount).Cells(i).Value = res.GetValue(i)
                         Next
                     End While
-                    DAPTablesAccess.Close()
+                    res.Close()
 
                     '--------------------------------------------------------------Access-----------Ende-----Access------------------------------------------------------------
             End Select
