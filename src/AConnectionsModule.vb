@@ -209,7 +209,7 @@ Module AConnectionsModule
                         For cFields = 0 To AccessFieldsSchema.Rows.Count - 1
 
                             TreeViewList.Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString(), 1, 1)
-                            TreeViewList.Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString()).Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString() + ", data type", TypeAccessToString(Int(AccessFieldsSchema.Rows.Item(cFields).Item("DATA_TYPE").ToString())), 1, 1)
+                            TreeViewList.Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString()).Nodes.Item(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString()).Nodes.Add(AccessTablesSchema.Rows.Item(cTables).Item("Table_Name").ToString() + ", " + AccessFieldsSchema.Rows.Item(cFields).Item("COLUMN_NAME").ToString() + ", data type", TypeAccessToString(AccessFieldsSchema.Rows.Item(cFields).Item("DATA_TYPE")), 1, 1)
                         Next
 
                     Next
@@ -328,7 +328,7 @@ Module AConnectionsModule
                 Case 1
                     '-------------------------------------------------------------MySQL-------------MySQL----------MySQL------------------------------------------------------
                     MySQLCommand.CommandType = CommandType.Text
-                    MySQLCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable.ToString + ")"
+                    MySQLCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable + ")"
 
                     DSSQL = MySQLCommand.CommandText
                     MySQLCommand.ExecuteNonQuery()
@@ -337,7 +337,7 @@ Module AConnectionsModule
                 Case 2
                     '--------------------------------------------------------------Access-----------Access---------Access-----------------------------------------------------
                     AccessCommand.CommandType = CommandType.Text
-                    AccessCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable.ToString + ")"
+                    AccessCommand.CommandText = "INSERT INTO " + QuoteName(TableName) + " (" + QuoteName(ColumnName) + ") VALUES (" + ValueToTable + ")"
 
                     DSSQL = AccessCommand.CommandText
                     AccessCommand.ExecuteNonQuery()
